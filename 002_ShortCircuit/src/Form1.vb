@@ -11,11 +11,11 @@ Public Class Form1
     End Sub
 
     Dim MX_Global As New MXCommon_WebReference.MXCommon       ' MXCommon class
-    Dim MSXE1516 As New MSXE1516_WebReference.MSXE1516        ' MSXE1516 class
+    Dim MSXE1516 As New ReadWrite.MSXE1516_WebReference.MSXE1516        ' MSXE1516 class
     ''' <summary>
     ''' This is replaced by each short circuit test call.
     ''' </summary>
-    Dim Response As New MSXE1516_WebReference.DefaultResponse      ' MSXE1516 Default Response class
+    Dim Response As New ReadWrite.MSXE1516_WebReference.DefaultResponse      ' MSXE1516 Default Response class
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set timeout

@@ -8,8 +8,8 @@ using System.Text;
 using System.Threading;
 using CallaLor;
 using CallaLor.ZenlaRix;
-using SynchroLatch.MXCommon_WebReference;
-using SynchroLatch.MSXE1516_WebReference;
+using ReadWrite.MXCommon_WebReference;
+using ReadWrite.MSXE1516_WebReference;
 
 namespace SynchroLatch
 {
@@ -978,7 +978,7 @@ namespace SynchroLatch
 		{
 			// The target is first replaced by a copy of default.ini, so keys not written below
 			// keep their default values. This throws outside the try if default.ini is missing.
-			System.IO.File.Copy(".\\default.ini",FileName,true);
+			System.IO.File.Copy("default.ini",FileName,true);
 			Ini.IniFile Ini = new Ini.IniFile(FileName);
 
 			try
@@ -1062,8 +1062,8 @@ namespace SynchroLatch
 			}
 			else
 			{
-				if (System.IO.File.Exists(".\\default.ini"))
-					LoadInitialisation(".\\default.ini"); 
+				if (System.IO.File.Exists("default.ini"))
+					LoadInitialisation("default.ini"); 
 			}
 		}
 

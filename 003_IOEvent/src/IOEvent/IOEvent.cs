@@ -7,6 +7,9 @@ using System.Text;
 using System.Net.Sockets;
 using CallaLor;
 using Ini;
+using ZenlaRix = CallaLor.ZenlaRix;
+using MXCommon_WebReference = ReadWrite.MXCommon_WebReference;
+using MSXE1516_WebReference = ReadWrite.MSXE1516_WebReference;
 
 namespace IOEvent
 {
@@ -1849,7 +1852,7 @@ namespace IOEvent
       int i = 0;
       // The target starts as a copy of .\default.ini, overwriting any existing file. Only the
       // listed keys are then rewritten, so any other content of default.ini carries over.
-      System.IO.File.Copy(@".\default.ini", FileName, true);
+      System.IO.File.Copy("default.ini", FileName, true);
       IniFile IniFile = new IniFile(FileName);
 
       try
@@ -2007,9 +2010,9 @@ namespace IOEvent
       }
       else
       {
-        if (System.IO.File.Exists(@".\default.ini") == true)
+        if (System.IO.File.Exists("default.ini") == true)
         {
-          LoadInitialisation(@".\default.ini");
+          LoadInitialisation("default.ini");
         }
       }
     }

@@ -1,4 +1,4 @@
-Namespace IOEvent.CallaLor.VELVANOControls
+Namespace CallaLor.VELVANOControls
 ''' <summary>
 ''' ComboBox here is the name of a type parameter, so this class does not derive from the Windows
 ''' Forms control. It only stores an index, which starts at 0.

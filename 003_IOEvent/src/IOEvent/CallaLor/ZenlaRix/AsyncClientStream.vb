@@ -1,7 +1,7 @@
 Imports System.Net.Sockets
 Imports System.Threading
 
-Namespace IOEvent.CallaLor.ZenlaRix
+Namespace CallaLor.ZenlaRix
 ''' <summary>
 ''' Receives fixed-size blocks of DataStreamSize bytes into a ring of NbrOfStreams buffers. The
 ''' receive side advances WriteStreamIndex and ReadData advances ReadStreamIndex.
