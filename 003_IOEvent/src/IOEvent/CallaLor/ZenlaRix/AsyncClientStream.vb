@@ -171,13 +171,13 @@ Public Class AsyncClientStream
     End Function
 
     ''' <summary>
-    ''' Initialised is cleared before Shutdown so the receive side ends silently. The Set releases a
-    ''' blocked ReadData.
+    ''' Initialised is cleared so the receive side ends silently when the socket's owner shuts it
+    ''' down; the owner does, and a second Shutdown here would fail once the receive was interrupted.
+    ''' The Set releases a blocked ReadData.
     ''' </summary>
     Public Function Stoop() As Boolean
         If (Initialised) Then
             Initialised = False
-            sClient.Shutdown(SocketShutdown.Both)
             receiveDone.Set()
             Return (True)
         End If
