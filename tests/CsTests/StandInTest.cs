@@ -130,6 +130,40 @@ namespace CsTests
       return true;
     }
 
+    /// <summary>
+    /// Starts the program with the INI file as its one argument and answers its "Function error"
+    /// message with Return. True when the message came and the program then ended.
+    /// </summary>
+    protected bool EndsAfterIniMessage(string program, string ini)
+    {
+      var start = new ProcessStartInfo("mono", "\"" + Path.Combine(AppDomain.CurrentDomain.BaseDirectory, program) + "\" " + ini) { UseShellExecute = false, WorkingDirectory = Folder };
+      using (Process process = Process.Start(start))
+      {
+        string window = "";
+        Stopwatch watch = Stopwatch.StartNew();
+        while (window == "" && watch.ElapsedMilliseconds < 8000 && !process.HasExited)
+        {
+          Thread.Sleep(200);
+          window = Xdotool("search --name \"Function error\"");
+        }
+        if (window != "") Xdotool("windowfocus --sync " + window.Split('\n')[0] + " key Return");
+        bool ended = process.WaitForExit(5000);
+        if (!ended) process.Kill();
+        return window != "" && ended;
+      }
+    }
+
+    static string Xdotool(string arguments)
+    {
+      var start = new ProcessStartInfo("xdotool", arguments) { RedirectStandardOutput = true, RedirectStandardError = true, UseShellExecute = false };
+      using (Process xdotool = Process.Start(start))
+      {
+        string output = xdotool.StandardOutput.ReadToEnd().Trim();
+        xdotool.WaitForExit();
+        return output;
+      }
+    }
+
     /// <summary>True when a client of the event stream gets a frame after the console command.</summary>
     protected bool FrameSent(string command)
     {
