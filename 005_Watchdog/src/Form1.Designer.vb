@@ -138,7 +138,7 @@ Partial Class Form1
         Me.label3.ForeColor = System.Drawing.Color.Black
         Me.label3.Location = New System.Drawing.Point(8, 16)
         Me.label3.Name = "label3"
-        Me.label3.Size = New System.Drawing.Size(528, 24)
+        Me.label3.Size = New System.Drawing.Size(528, 26)
         Me.label3.TabIndex = 0
         Me.label3.Visible = False
         '
