@@ -1850,7 +1850,7 @@ namespace IOEvent
     void SaveInitialisation(string FileName)
     {
       int i = 0;
-      // The target starts as a copy of .\default.ini, overwriting any existing file. Only the
+      // The target starts as a copy of default.ini, overwriting any existing file. Only the
       // listed keys are then rewritten, so any other content of default.ini carries over.
       System.IO.File.Copy("default.ini", FileName, true);
       IniFile IniFile = new IniFile(FileName);
@@ -1999,7 +1999,7 @@ namespace IOEvent
       TB_ChannelState[15] = TB_ChannelState15;
 
       // Exactly one command-line argument is taken as the INI path and loaded only if the file
-      // exists. With no argument, .\default.ini is used if present. With two or more arguments, no
+      // exists. With no argument, default.ini is used if present. With two or more arguments, no
       // file is loaded.
       if (Environment.GetCommandLineArgs().Length == 2)
       {
