@@ -172,8 +172,8 @@ Public Class AsyncClientStream
 
     ''' <summary>
     ''' Initialised is cleared so the receive side ends silently when the socket's owner shuts it
-    ''' down; the owner does, and a second Shutdown here would fail once the receive was interrupted.
-    ''' The Set releases a blocked ReadData.
+    ''' down, as the programs do right after Stoop (a second Shutdown fails once the first has
+    ''' interrupted the receive). The Set releases a blocked ReadData.
     ''' </summary>
     Public Function Stoop() As Boolean
         If (Initialised) Then
