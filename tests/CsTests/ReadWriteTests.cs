@@ -2,7 +2,6 @@ using System;
 using System.Diagnostics;
 using System.IO;
 using System.Text;
-using System.Threading;
 using ReadWrite.MSXE1516_WebReference;
 using ReadWrite.MXCommon_WebReference;
 using Xunit;
