@@ -33,6 +33,7 @@ Public Class Form1
         Dim iPortNumber As ULong = 0
         Dim iChannelNumber As ULong = 0
         Dim lReserved As Integer = 0
+        Dim ulIPPart As ULong = 0
 
         ' Verify IP address
         ' -----------------
@@ -42,10 +43,10 @@ Public Class Form1
             Return
         End If
         ' Each part must parse as a base-10 number below 256 before the URL is built.
-        If (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256) Then
-            If (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256) Then
-                If (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256) Then
-                    If (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256) Then
+        If (ULong.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, ulIPPart) AndAlso ulIPPart < 256) Then
+            If (ULong.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, ulIPPart) AndAlso ulIPPart < 256) Then
+                If (ULong.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, ulIPPart) AndAlso ulIPPart < 256) Then
+                    If (ULong.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, ulIPPart) AndAlso ulIPPart < 256) Then
                         MX_Global.Url = "http://" & TB_IPAddress_0.Text & "." & TB_IPAddress_1.Text & "." & TB_IPAddress_2.Text & "." & TB_IPAddress_3.Text & ":5555"
                         ' Both proxies must point at the same module before any call below.
                         MSXE1516.Url = MX_Global.Url

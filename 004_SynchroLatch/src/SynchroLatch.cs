@@ -30,10 +30,14 @@ namespace SynchroLatch
 		//TCP/IP interface
 		private Socket SocketClient;
 		private AsyncClientStream Client = null;
+		//Receiving thread, waited for by the stop before the client, socket and file go
+		private Thread ClientThread = null;
 		//Text buffer displayed
 		private string DisplayText;
 		private string DisplayTimeStamp;
 		private string DisplaySynchroLatchCounter;
+		//Last latched state displayed
+		private ulong DisplayLatchedState;
 		//Inputs diplay
 		private TextBox[] TB_ChannelState = new TextBox[16];
 		//Use time stamp for latch events information
@@ -1008,9 +1012,8 @@ namespace SynchroLatch
 				sw_File.WriteLine("WantTimeStamp = y"); 
 			else
 				sw_File.WriteLine("WantTimeStamp = n"); 
-			// This comment line is written, but no filter time value follows it. The next line is
-			// WantSaveInFile.
 			sw_File.WriteLine("# Filter time for the digital input (0 to 65535) in us, 0 for disabled"); 
+			sw_File.WriteLine("FilterTime = " + TB_FilterTime.Text);
 			if (CB_SaveInFile.Checked)
 				sw_File.WriteLine("WantSaveInFile = y"); 
 			else
@@ -1140,14 +1143,16 @@ namespace SynchroLatch
 			for (int cpt = 15; cpt >= 0; cpt--)
 			{
 				// Bit n of the latched word is channel n, and TB_ChannelState[n] is its indicator.
+				// It is painted on the form's thread only (DisplayTimer_Tick): from the receiving
+				// thread only the string is built.
 				if (((LatchedState>>cpt)&1) == 1)
 				{
-					TB_ChannelState[cpt].BackColor = this.HighColor;
+					if (!InvokeRequired) TB_ChannelState[cpt].BackColor = this.HighColor;
 					LatchedStateStr += "1;";
 				}
 				else
 				{
-					TB_ChannelState[cpt].BackColor = this.LowColor;
+					if (!InvokeRequired) TB_ChannelState[cpt].BackColor = this.LowColor;
 					LatchedStateStr += "0;";
 				}
 			}
@@ -1161,6 +1166,7 @@ namespace SynchroLatch
 			//variables locales
 			byte[] module_info = new Byte[200];
 			ASCIIEncoding encoding = new System.Text.ASCIIEncoding();
+			ulong ip_part;
 
 			// Reconnecting first stops any active run, so its socket and thread do not outlive the
 			// new address.
@@ -1179,21 +1185,20 @@ namespace SynchroLatch
 				TB_ChannelState[cptIn].BackColor = NotUsedColor;
 			}
 
-			// Empty fields are rejected first, because Convert.ToUInt64 would throw on them.
+			// Empty fields are rejected first, with their own message.
 			if (TB_IPAddress_0.Text.ToString() == "" || TB_IPAddress_1.Text.ToString() == "" || TB_IPAddress_2.Text.ToString() == "" || TB_IPAddress_3.Text.ToString() == "") 
 			{
 				MessageBox.Show("The IP address you enter is not valid, please try again.","IP address error",MessageBoxButtons.OK, MessageBoxIcon.Warning);
 				return;
 			}
-			// The >= 0 test always holds for ulong, so only the < 256 limit applies. Non-numeric
-			// text still throws here, outside the try.
-			if ((System.Convert.ToUInt64(TB_IPAddress_0.Text.ToString(),10) >= 0) && (System.Convert.ToUInt64(TB_IPAddress_0.Text.ToString(),10) < 256))
+			// Each part must be a base-10 number below 256; other text gets the part's message.
+			if (UInt64.TryParse(TB_IPAddress_0.Text, System.Globalization.NumberStyles.None, null, out ip_part) && (ip_part < 256))
 			{
-				if ((System.Convert.ToUInt64(TB_IPAddress_1.Text.ToString(),10) >= 0) && (System.Convert.ToUInt64(TB_IPAddress_1.Text.ToString(),10) < 256))
+				if (UInt64.TryParse(TB_IPAddress_1.Text, System.Globalization.NumberStyles.None, null, out ip_part) && (ip_part < 256))
 				{
-					if ((System.Convert.ToUInt64(TB_IPAddress_2.Text.ToString(),10) >= 0) && (System.Convert.ToUInt64(TB_IPAddress_2.Text.ToString(),10) < 256))
+					if (UInt64.TryParse(TB_IPAddress_2.Text, System.Globalization.NumberStyles.None, null, out ip_part) && (ip_part < 256))
 					{
-						if ((System.Convert.ToUInt64(TB_IPAddress_3.Text.ToString(),10) >= 0) && (System.Convert.ToUInt64(TB_IPAddress_3.Text.ToString(),10) < 256))
+						if (UInt64.TryParse(TB_IPAddress_3.Text, System.Globalization.NumberStyles.None, null, out ip_part) && (ip_part < 256))
 						{
 							//Creation of SOAP client in function of IP address
 							try
@@ -1248,7 +1253,6 @@ namespace SynchroLatch
 			int Status = 0;
 			int ErrorCode = 0;
 			uint FilterTime = 0;
-			Thread ClientThread;
 
 			//clear the buffer for the tests
 			TB_SynchroLatchHistoric.Text = "";
@@ -1265,10 +1269,8 @@ namespace SynchroLatch
 			
 			//Convert datas
 			TimeStamp = Convert.ToInt32(RB_TimeStampUsed.Checked);
-			// Convert.ToUInt32 throws on empty, non-numeric or negative text. That exception is
-			// not caught here.
-			FilterTime = Convert.ToUInt32(TB_FilterTime.Text);
-			if (FilterTime > 65535)
+			// Empty, non-numeric or negative text is not valid either.
+			if (!UInt32.TryParse(TB_FilterTime.Text, out FilterTime) || (FilterTime > 65535))
 			{
 				MessageBox.Show("The filter time you enter is not valid, please try again.", "Filter time error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 				return;
@@ -1277,7 +1279,16 @@ namespace SynchroLatch
 			//Init the log file
 			if (CB_SaveInFile.Checked)
 			{
-				sw_File = new StreamWriter (TB_SaveFileName.Text, false);
+				try
+				{
+					sw_File = new StreamWriter (TB_SaveFileName.Text, false);
+				}
+				catch(Exception ex)
+				{
+					// No file chosen, or one that cannot be written: nothing is started yet.
+					MessageBox.Show("Log file exception occur : " + ex.Message,"Function error",MessageBoxButtons.OK, MessageBoxIcon.Warning);
+					return;
+				}
 				sw_File.AutoFlush = true;
 				sw_File.WriteLine("Module synchro latch initialisation :"); 
 				SaveInitialisationInTextFile();
@@ -1339,7 +1350,20 @@ namespace SynchroLatch
 				SocketClient.ReceiveBufferSize = 1048576;	//1024*1024
 				// Port 8989 carries the event stream. The SOAP calls use port 5555 on the same
 				// address.
-				SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text,8989);
+				try
+				{
+					SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text,8989);
+				}
+				catch(Exception ex)
+				{
+					MessageBox.Show("Socket connection exception occur : " + ex.Message,"Function error",MessageBoxButtons.OK, MessageBoxIcon.Warning);
+					// The unconnected socket is not kept: the stop path shuts down a stored one.
+					// It still closes the client and the log file.
+					SocketClient.Close();
+					SocketClient = null;
+					B_StopSynchroLatch_Click(null, null);
+					return;
+				}
 				//Connection block length :
 				//Length of a synchro latch event (4 words if there is a time stamp and 2 words if not) * 4 bytes
 				Client.SingleFramesSize = (2 + (2*TimeStamp))*4;
@@ -1404,6 +1428,9 @@ namespace SynchroLatch
 			{
 				//Stop the client thread
 				Client.Stoop();
+				// The receiving thread ends once ReadData returns null. It is waited for, so
+				// that it never reads a cleared Client or writes to a closed log file.
+				if (ClientThread != null) ClientThread.Join();
 				Client = null;
 			}
 			if (SocketClient != null)
@@ -1506,6 +1533,7 @@ namespace SynchroLatch
 					}
 					//display latch information
 					vConvertSynchroLatchInfos((BitConverter.ToUInt32(Data,cpt+4)),out LatchedState);
+					DisplayLatchedState = BitConverter.ToUInt32(Data,cpt+4);
 					// DisplayTimeStamp stays empty when the time stamp is not used, which leaves
 					// the date column empty in the file.
 					Information_2 += ';' +  DisplayTimeStamp + ';' + LatchedState;
@@ -1527,6 +1555,12 @@ namespace SynchroLatch
 			TB_SynchroLatchHistoric.ScrollToCaret();
 			L_TimeStamp.Text  = DisplayTimeStamp;
 			L_SynchroLatchCounter.Text  = DisplaySynchroLatchCounter;
+			//the indicators show the last latched state, once one came
+			if (DisplaySynchroLatchCounter != "")
+			{
+				string LatchedState;
+				vConvertSynchroLatchInfos(DisplayLatchedState, out LatchedState);
+			}
 		}
 		private void B_SelectFile_Click(object sender, System.EventArgs e)
 		{

@@ -27,6 +27,7 @@ Public Class Form1
         Dim iReturnValue As Integer
         Dim iErrorCode As Integer
         Dim uiCpt As UInt64 = 0
+        Dim uiIPPart As UInt64 = 0
         iErrorCode = 0
         iReturnValue = 0
         ' Check for valid IP address
@@ -35,10 +36,10 @@ Public Class Form1
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             ' Check each part of the IP address to see if it's between 0 and 255.
-            If ((CType(Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10), UInt64) >= 0) And (CType(Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10), UInt64) < 256)) Then
-                If ((CType(Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10), UInt64) >= 0) And (CType(Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10), UInt64) < 256)) Then
-                    If ((CType(Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10), UInt64) >= 0) And (CType(Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10), UInt64) < 256)) Then
-                        If ((CType(Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10), UInt64) >= 0) And (CType(Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10), UInt64) < 256)) Then
+            If (UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, uiIPPart) AndAlso (uiIPPart < 256)) Then
+                If (UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, uiIPPart) AndAlso (uiIPPart < 256)) Then
+                    If (UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, uiIPPart) AndAlso (uiIPPart < 256)) Then
+                        If (UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, uiIPPart) AndAlso (uiIPPart < 256)) Then
                             ' Set the webservice url according the ip address enter in the textboxes
                             MX_Global.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
                             MSXE1516.Url = MX_Global.Url
@@ -47,8 +48,8 @@ Public Class Form1
                                 ' Call the webmethod
                                 Try
                                     ' 1 selects output mode for port uiCpt. The first nonzero
-                                    ' return ends the loop with iReturnValue still nonzero, so
-                                    ' the watchdog is not started.
+                                    ' return or exception ends the loop with iReturnValue
+                                    ' nonzero, so the watchdog is not started.
                                     iReturnValue = MSXE1516.DigitalIOInitPortConfiguration(uiCpt, 1, iErrorCode) ' Digital output
                                     If (iReturnValue <> 0) Then
                                         MessageBox.Show("DigitalIOInitPortConfiguration Error : " + iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -56,6 +57,7 @@ Public Class Form1
                                     End If
                                 Catch ex As Exception
                                     MessageBox.Show("DigitalIOInitPortConfiguration Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                    iReturnValue = -1
                                     Exit For
                                 End Try
                             Next

@@ -6,6 +6,7 @@ using System.Linq;
 using System.Net.Sockets;
 using System.Reflection;
 using System.Threading;
+using System.Threading.Tasks;
 using System.Windows.Forms;
 using ReadWrite.MSXE1516_WebReference;
 using StandIn;
@@ -62,6 +63,44 @@ namespace CsTests
     protected static MSXE1516 Proxy()
     {
       return new MSXE1516 { Url = "http://127.0.0.1:5555" };
+    }
+
+    /// <summary>Closes the module's event port, so that connecting to it is refused.</summary>
+    protected void CloseEventPort()
+    {
+      ((TcpListener)typeof(MSXE1516StandIn).GetField("events", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(Module)).Stop();
+    }
+
+    /// <summary>The indicator's colour is set on the test's (the form's) thread only.</summary>
+    protected static void AssertPaintedOnTheFormsThread(TextBox indicator, Action action)
+    {
+      var painters = new List<Thread>();
+      indicator.BackColorChanged += delegate { painters.Add(Thread.CurrentThread); };
+      action();
+      Assert.All(painters, painter => Assert.Same(Thread.CurrentThread, painter));
+    }
+
+    /// <summary>
+    /// Runs the action while the console commands are sent over and over (their printed lines
+    /// dropped), so that frames still stream in while the program stops.
+    /// </summary>
+    protected void WhileFramesStream(Action action, params string[] commands)
+    {
+      TextWriter console = Console.Out;
+      bool done = false;
+      Console.SetOut(TextWriter.Null);
+      Task burst = Task.Run(() => { for (int i = 0; !done; i++) Module.Command(commands[i % commands.Length]); });
+      try
+      {
+        Thread.Sleep(200);
+        action();
+      }
+      finally
+      {
+        done = true;
+        burst.Wait();
+        Console.SetOut(console);
+      }
     }
 
     protected static T Find<T>(Form form, string name) where T : Control

@@ -53,6 +53,26 @@ Public Class AsyncClientStreamTests
     End Sub
 
     <Fact>
+    Public Sub StartViaCallbackEndsOnAResetConnection()
+        ' The box comes on a pool thread. Under Mono it would leave the forms' synchronization
+        ' context on that thread, where later socket callbacks of other tests would wait.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Try
+            Assert.True(Client.StartViaCallback(Receiver))
+            Sender.LingerState = New LingerOption(True, 0)
+            Sender.Close()
+            Dim reader = Task.Run(Function() Client.ReadData())
+            Dim messages = StandInTest.MessagesOf(Sub() StandInTest.WaitUntil(Function() False, 1000))
+            Assert.True(reader.Wait(0))
+            Assert.Null(reader.Result)
+            Assert.Single(messages)
+            Assert.StartsWith("Socket reception exception occur : ", messages(0))
+        Finally
+            WindowsFormsSynchronizationContext.AutoInstall = True
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StoopEndsAWaitingReadData()
         Assert.True(Client.Start(Receiver))
         Dim reader = Task.Run(Function() Client.ReadData())
@@ -61,6 +81,27 @@ Public Class AsyncClientStreamTests
         Assert.True(Client.Stoop())
         Assert.True(reader.Wait(2000))
         Assert.Null(reader.Result)
+    End Sub
+
+    <Fact>
+    Public Sub StoopHoldsWhileFramesKeepArriving()
+        Assert.True(Client.Start(Receiver))
+        Dim done = False
+        Dim sending = Task.Run(Sub()
+                                   While Not done
+                                       Sender.Send(New Byte(7) {})
+                                       Thread.Sleep(1)
+                                   End While
+                               End Sub)
+        Try
+            Assert.NotNull(Client.ReadData())
+            Assert.True(Client.Stoop())
+            Thread.Sleep(50)
+            Assert.Null(Client.ReadData())
+        Finally
+            done = True
+            sending.Wait()
+        End Try
     End Sub
 
     <Fact>

@@ -26,6 +26,8 @@ Public Class IOEventTests
         Dim form = ShowForm(Of IOEvent.Form1)()
         TypeAddress(form, "", "0", "0", "1")
         Assert.Equal({"The IP address you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "B_Connection")))
+        TypeAddress(form, "127", "a", "0", "1")
+        Assert.Equal({"The IP address (part 2) you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "B_Connection")))
         Assert.False(Find(Of GroupBox)(form, "GB_EventConfiguration").Enabled)
     End Sub
 
@@ -34,6 +36,8 @@ Public Class IOEventTests
         Dim form = Connected()
         Dim history = Find(Of TextBox)(form, "TB_EventHistoric")
         Dim counter = Find(Of Label)(form, "L_EventCounter")
+        Dim painters As New List(Of Thread)
+        AddHandler Find(Of TextBox)(form, "TB_ChannelState0").BackColorChanged, Sub() painters.Add(Thread.CurrentThread)
         Configure(form, 0, 2)
         Configure(form, 3, 3)
         Find(Of RadioButton)(form, "RB_TimeStampUsed").Checked = True
@@ -44,6 +48,7 @@ Public Class IOEventTests
         Assert.NotEqual("", Find(Of Label)(form, "L_TimeStamp").Text)
         Assert.Equal(Find(Of TextBox)(form, "TB_Event").BackColor, Find(Of TextBox)(form, "TB_ChannelEvent3").BackColor)
         Assert.Equal(Find(Of TextBox)(form, "TB_High").BackColor, Find(Of TextBox)(form, "TB_ChannelState0").BackColor)
+        Assert.All(painters, Sub(painter) Assert.Same(Thread.CurrentThread, painter))
         Module1516.Command("inputs 1")
         Assert.True(WaitUntil(Function() counter.Text = "2" AndAlso history.Text.Contains("Event 1: ")), history.Text)
         Assert.Contains("Event 1: ", history.Text)
@@ -66,7 +71,22 @@ Public Class IOEventTests
         Configure(form, 0, 1)
         Find(Of TextBox)(form, "TB_FilterTime").Text = "65536"
         Assert.Equal({"The filter time you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "B_StartEvent")))
+        Find(Of TextBox)(form, "TB_FilterTime").Text = ""
+        Assert.Equal({"The filter time you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "B_StartEvent")))
         Assert.True(Find(Of Button)(form, "B_StartEvent").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub StartReportsARefusedEventPort()
+        Dim form = Connected()
+        Configure(form, 0, 2)
+        CloseEventPort()
+        Dim messages = MessagesOf(Sub() Click(form, "B_StartEvent"))
+        Assert.Single(messages)
+        Assert.StartsWith("Socket connection exception occur : ", messages(0))
+        Assert.True(Find(Of Button)(form, "B_StartEvent").Enabled)
+        Assert.False(Find(Of Button)(form, "B_StopEvent").Enabled)
+        Assert.Empty(MessagesOf(Sub() form.Close()))
     End Sub
 
     ''' <summary>True when a client of the event stream gets a frame after the input change.</summary>
@@ -89,7 +109,7 @@ Public Class IOEventTests
         Configure(form, 0, 3)
         Assert.Empty(MessagesOf(Sub() Click(form, "B_StartEvent")))
         Assert.True(EventSent("1"))
-        Click(form, "B_StopEvent")
+        WhileFramesStream(Sub() Click(form, "B_StopEvent"), "inputs 0", "inputs 1")
         Assert.True(Find(Of Button)(form, "B_StartEvent").Enabled)
         Assert.False(EventSent("0"))
 

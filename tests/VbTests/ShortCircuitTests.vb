@@ -24,6 +24,8 @@ Public Class ShortCircuitTests
         Assert.Equal({"The IP address you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
         TypeAddress(form, "127", "0", "0", "256")
         Assert.Equal({"The IP address (part 4) you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
+        TypeAddress(form, "127", "0", "x", "1")
+        Assert.Equal({"The IP address (part 3) you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
         Assert.False(Find(Of Button)(form, "button18").Enabled)
     End Sub
 

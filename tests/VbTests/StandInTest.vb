@@ -34,6 +34,36 @@ Public Class StandInTest
         Return New MSXE1516 With {.Url = "http://127.0.0.1:5555"}
     End Function
 
+    ''' <summary>Closes the module's event port, so that connecting to it is refused.</summary>
+    Protected Sub CloseEventPort()
+        CType(GetType(MSXE1516StandIn).GetField("events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Module1516), Net.Sockets.TcpListener).Stop()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action while the console commands are sent over and over (their printed lines
+    ''' dropped), so that frames still stream in while the program stops.
+    ''' </summary>
+    Protected Sub WhileFramesStream(action As Action, ParamArray commands As String())
+        Dim console = System.Console.Out
+        Dim done = False
+        System.Console.SetOut(IO.TextWriter.Null)
+        Dim burst = Task.Run(Sub()
+                                 Dim i = 0
+                                 While Not done
+                                     Module1516.Command(commands(i Mod commands.Length))
+                                     i += 1
+                                 End While
+                             End Sub)
+        Try
+            Thread.Sleep(200)
+            action()
+        Finally
+            done = True
+            burst.Wait()
+            System.Console.SetOut(console)
+        End Try
+    End Sub
+
     Protected Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
@@ -50,14 +80,15 @@ Public Class StandInTest
     End Sub
 
     ''' <summary>Runs the action; each message box it shows is read and closed.</summary>
-    Protected Shared Function MessagesOf(action As Action) As List(Of String)
+    Protected Friend Shared Function MessagesOf(action As Action) As List(Of String)
         Dim texts As New List(Of String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
         AddHandler timer.Tick, Sub()
                                    For Each box As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                        If box.GetType().Name = "MessageBoxForm" Then
                                            texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                                           box.Close()
+                                           ' On its own thread, a box shown by a socket callback.
+                                           box.BeginInvoke(New MethodInvoker(AddressOf box.Close))
                                        End If
                                    Next
                                End Sub
@@ -71,7 +102,7 @@ Public Class StandInTest
     End Function
 
     ''' <summary>Lets the form run until the condition holds, for five seconds at most.</summary>
-    Protected Shared Function WaitUntil(condition As Func(Of Boolean), Optional milliseconds As Integer = 5000) As Boolean
+    Protected Friend Shared Function WaitUntil(condition As Func(Of Boolean), Optional milliseconds As Integer = 5000) As Boolean
         Dim watch = Stopwatch.StartNew()
         While Not condition()
             If watch.ElapsedMilliseconds > milliseconds Then Return False

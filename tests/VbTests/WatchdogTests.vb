@@ -37,7 +37,21 @@ Public Class WatchdogTests
         Assert.Equal({"The IP address you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
         TypeAddress(form, "300", "0", "0", "1")
         Assert.Equal({"The IP address (part 1) you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
+        TypeAddress(form, "127", "-1", "0", "1")
+        Assert.Equal({"The IP address (part 2) you enter is not valid, please try again."}, MessagesOf(Sub() Click(form, "button1")))
         Assert.True(Find(Of Button)(form, "button1").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnreachableModuleStopsTheStartBeforeTheWatchdog()
+        Module1516.Dispose()
+        Dim form = ShowForm(Of Watchdog.Form1)()
+        TypeAddress(form, "127", "0", "0", "1")
+        Dim messages = MessagesOf(Sub() Click(form, "button1"))
+        Assert.Single(messages)
+        Assert.StartsWith("DigitalIOInitPortConfiguration Exception occur : ", messages(0))
+        Assert.True(Find(Of Button)(form, "button1").Enabled)
+        Assert.False(Find(Of Button)(form, "button2").Enabled)
     End Sub
 
     <Fact>

@@ -29,6 +29,8 @@ Public Class Form1
     Private SocketClient As Socket = Nothing
     'Socket threading object
     Private Client As CallaLor.ZenlaRix.AsyncClientStream = Nothing
+    'Reader thread, waited for by B_StopEvent_Click before the client and socket go
+    Private ClientThread As Thread = Nothing
 
     'Data used to display event
     Private DisplayText As String
@@ -36,6 +38,9 @@ Public Class Form1
     Private DisplayTimeStamp As String
     'Data used to display event counter
     Private DisplayEventCounter As String
+    'Data used to display the last event source and input state
+    Private DisplayEventMask As ULong
+    Private DisplayEventState As ULong
     'Data used to inform system if timestamp is used
     Private TimeStamp As Integer = 0
 
@@ -189,7 +194,8 @@ Public Class Form1
 
     ''' <summary>
     ''' Paints the 16 event and state indicators from the low 16 bits of each value and returns the
-    ''' same bits as text. Higher bits are ignored.
+    ''' same bits as text. Higher bits are ignored. Called from the reader thread, it only returns
+    ''' the text: DisplayTimer_Tick paints on the form's thread.
     ''' </summary>
     Private Sub vConvertEventInfos(ByVal EventMask As ULong, ByVal EventState As ULong, ByRef EventMaskStr As String, ByRef EventStateStr As String)
         Dim i As Integer
@@ -202,18 +208,18 @@ Public Class Form1
         For i = 15 To 0 Step -1
             'refresh and convert event mask
             If (((EventMask >> i) And 1) = 1) Then
-                TB_ChannelEvent(i).BackColor = EventColor
+                If Not InvokeRequired Then TB_ChannelEvent(i).BackColor = EventColor
                 EventMaskStr &= "1"
             Else
-                TB_ChannelEvent(i).BackColor = NotUsedColor
+                If Not InvokeRequired Then TB_ChannelEvent(i).BackColor = NotUsedColor
                 EventMaskStr &= "0"
             End If
             'refresh and convert event state
             If (((EventState >> i) And 1) = 1) Then
-                TB_ChannelState(i).BackColor = HighColor
+                If Not InvokeRequired Then TB_ChannelState(i).BackColor = HighColor
                 EventStateStr &= "1"
             Else
-                TB_ChannelState(i).BackColor = LowColor
+                If Not InvokeRequired Then TB_ChannelState(i).BackColor = LowColor
                 EventStateStr &= "0"
             End If
         Next
@@ -227,6 +233,7 @@ Public Class Form1
         ' including trailing zero bytes.
         Dim modInfo(200) As Byte
         Dim Encode As ASCIIEncoding
+        Dim IPPart As ULong
 
         'create new encoder
         Encode = New ASCIIEncoding
@@ -252,14 +259,14 @@ Public Class Form1
         If ((TB_IPAddress_0.Text.ToString = "") Or (TB_IPAddress_1.Text.ToString = "") Or _
          (TB_IPAddress_2.Text.ToString = "") Or (TB_IPAddress_3.Text.ToString = "")) Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        ElseIf (System.Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) >= 0) And _
-            (System.Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) < 256) Then
-            If (System.Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) >= 0) And _
-               (System.Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) < 256) Then
-                If (System.Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) >= 0) And _
-                    (System.Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) < 256) Then
-                    If (System.Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) >= 0) And _
-                        (System.Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) < 256) Then
+        ElseIf ULong.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, IPPart) AndAlso _
+            (IPPart < 256) Then
+            If ULong.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, IPPart) AndAlso _
+               (IPPart < 256) Then
+                If ULong.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, IPPart) AndAlso _
+                    (IPPart < 256) Then
+                    If ULong.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, IPPart) AndAlso _
+                        (IPPart < 256) Then
                         Try
                             ' Initialize SOAP session
                             MSXECommon.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
@@ -293,7 +300,6 @@ Public Class Form1
         Dim i As Integer
         Dim ApiRet As Integer = 0
         Dim ApiErr As Integer = 0
-        Dim ClientThread As Thread
         Dim FilterTime As UInteger
         Dim ChannelEnable As Boolean = False
 
@@ -331,9 +337,8 @@ Public Class Form1
         End If
 
         'Convert Filtertime
-        FilterTime = Convert.ToUInt32(TB_FilterTime.Text)
         ' Range 0 to 65535 as stated on the form, where 0 disables the filter.
-        If (FilterTime > 65535) Then
+        If Not UInteger.TryParse(TB_FilterTime.Text, FilterTime) OrElse (FilterTime > 65535) Then
             MessageBox.Show("The filter time you enter is not valid, please try again.", "Filter time error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -376,7 +381,16 @@ Public Class Form1
             ' 1 MiB receive buffer.
             SocketClient.ReceiveBufferSize = 1024 * 1024
             ' Events arrive on TCP port 8989, while SOAP calls use port 5555.
-            SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text, 8989)
+            Try
+                SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text, 8989)
+            Catch ex As Exception
+                MessageBox.Show("Socket connection exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                ' The unconnected socket is not kept: B_StopEvent_Click shuts down a stored one.
+                SocketClient.Close()
+                SocketClient = Nothing
+                B_StopEvent_Click(Nothing, Nothing)
+                Exit Sub
+            End Try
 
             ' The frame size must match the layout read in ClientThreadFct. TimeStamp 0 gives (2 +
             ' 0) * 4 = 8 bytes; TimeStamp 1 gives (2 + 2) * 4 = 16 bytes.
@@ -434,6 +448,9 @@ Public Class Form1
         ' stop socket reception
         If Not IsNothing(Client) Then
             Client.Stoop()
+            ' The reader thread ends once ReadData returns Nothing. It is waited for, so that it
+            ' never reads a cleared Client.
+            If Not IsNothing(ClientThread) Then ClientThread.Join()
             Client = Nothing
         End If
 
@@ -477,7 +494,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reader thread started by B_StartEvent_Click. It only fills the Display strings, which
+    ''' Reader thread started by B_StartEvent_Click. It only fills the Display fields, which
     ''' DisplayTimer_Tick copies to the screen.
     ''' </summary>
     Private Sub ClientThreadFct()
@@ -526,6 +543,8 @@ Public Class Form1
             End If
             'Convert event infos ulongs into string
             vConvertEventInfos(BitConverter.ToUInt32(Buffer, ReadIndex + 0), BitConverter.ToUInt32(Buffer, ReadIndex + 4), ChannelEvent, ChannelState)
+            DisplayEventMask = BitConverter.ToUInt32(Buffer, ReadIndex + 0)
+            DisplayEventState = BitConverter.ToUInt32(Buffer, ReadIndex + 4)
             'Display Infos
             EventData += Environment.NewLine + _
                 "Event source: " + ChannelEvent + " / " + _
@@ -540,6 +559,9 @@ Public Class Form1
     ''' The timer runs only while events are enabled, with a 1 ms interval.
     ''' </summary>
     Private Sub DisplayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer.Tick
+        Dim ChannelEvent As String = ""
+        Dim ChannelState As String = ""
+
         'Send text to screen
         TB_EventHistoric.Text = DisplayText
         'refresh caret position
@@ -550,6 +572,10 @@ Public Class Form1
         L_TimeStamp.Text = DisplayTimeStamp
         'Refresh eventcounter
         L_EventCounter.Text = DisplayEventCounter
+        'Refresh the indicators once an event came
+        If DisplayEventCounter <> "" Then
+            vConvertEventInfos(DisplayEventMask, DisplayEventState, ChannelEvent, ChannelState)
+        End If
     End Sub
 
 End Class

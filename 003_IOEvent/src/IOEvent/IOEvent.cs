@@ -1765,11 +1765,18 @@ namespace IOEvent
     Socket SocketClient;
     ZenlaRix.AsyncClientStream Client;
     /// <summary>
+    /// The reader thread, waited for by B_StopEvent_Click before the client, the socket and the
+    /// log file go.
+    /// </summary>
+    Thread MyThread;
+    /// <summary>
     /// Written by the reader thread and read by DisplayTimer_Tick.
     /// </summary>
     string DisplayText;
     string DisplayTimeStamp;
     string DisplayEventCounter;
+    ulong DisplayEventMask;
+    ulong DisplayEventState;
     /// <summary>
     /// 1 when time stamps were requested at start, otherwise 0. It sets both the frame size and the
     /// frame offsets.
@@ -1887,8 +1894,8 @@ namespace IOEvent
     }
 
     /// <summary>
-    /// Writes the same keys as SaveInitialisation, with explanatory "#" lines, into the open log
-    /// file. sw_File must already be open.
+    /// Writes the same keys as SaveInitialisation and the filter time in use, with explanatory "#"
+    /// lines, into the open log file. sw_File must already be open.
     /// </summary>
     void SaveInitialisationInTextFile()
     {
@@ -1910,6 +1917,7 @@ namespace IOEvent
         sw_File.WriteLine("WantTimeStamp = n");
       }
       sw_File.WriteLine("# Filter time for the digital input (0 to 65535) in us, 0 for disabled");
+      sw_File.WriteLine("FilterTime = " + TB_FilterTime.Text);
       if (CB_SaveInFile.Checked == true)
       {
         sw_File.WriteLine("WantSaveInFile = y");
@@ -2083,7 +2091,8 @@ namespace IOEvent
     /// <summary>
     /// Walks from bit 15 down to bit 0, so both strings list Inp15 first, matching the column
     /// header written to the log file. For example, mask 0x0005 gives "0;" thirteen times followed
-    /// by "1;0;1;". It also recolours the indicator boxes for every channel on each call.
+    /// by "1;0;1;". On the form's thread (DisplayTimer_Tick) it also recolours the indicator boxes
+    /// for every channel; from the reader thread it only builds the strings.
     /// </summary>
     void vConvertEventInfos(ulong EventMask, ulong EventState, out string EventMaskStr, out string EventStateStr)
     {
@@ -2093,22 +2102,22 @@ namespace IOEvent
       { 
         if (((EventMask>>i) & 1) == 1)
         {
-          TB_ChannelEvent[i].BackColor = EventColor;
+          if (!InvokeRequired) TB_ChannelEvent[i].BackColor = EventColor;
           EventMaskStr = EventMaskStr + "1;";
         }
         else
         {
-          TB_ChannelEvent[i].BackColor = NotUsedColor;
+          if (!InvokeRequired) TB_ChannelEvent[i].BackColor = NotUsedColor;
           EventMaskStr = EventMaskStr + "0;";
         }
         if (((EventState >> i) & 1) == 1)
         {
-          TB_ChannelState[i].BackColor = HighColor;
+          if (!InvokeRequired) TB_ChannelState[i].BackColor = HighColor;
           EventStateStr = EventStateStr + "1;";
         }
         else
         {
-          TB_ChannelState[i].BackColor = LowColor;
+          if (!InvokeRequired) TB_ChannelState[i].BackColor = LowColor;
           EventStateStr = EventStateStr + "0;";
         }
       }
@@ -2118,6 +2127,7 @@ namespace IOEvent
     {
       byte[] temp = new Byte[200];
       ASCIIEncoding AE = new ASCIIEncoding();
+      ulong IPPart;
 
       // Button connection is pressed, we stop eventual event
       B_StopEvent_Click(null, null);
@@ -2154,13 +2164,13 @@ namespace IOEvent
         MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
         return;
       }
-      else if (((Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0) && (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256)))
+      else if ((UInt64.TryParse(TB_IPAddress_0.Text, System.Globalization.NumberStyles.None, null, out IPPart) && (IPPart < 256)))
       {
-        if (((Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0) && (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256)))
+        if ((UInt64.TryParse(TB_IPAddress_1.Text, System.Globalization.NumberStyles.None, null, out IPPart) && (IPPart < 256)))
         {
-          if (((Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0) && (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256)))
+          if ((UInt64.TryParse(TB_IPAddress_2.Text, System.Globalization.NumberStyles.None, null, out IPPart) && (IPPart < 256)))
           {
-            if (((Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0) && (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256)))
+            if ((UInt64.TryParse(TB_IPAddress_3.Text, System.Globalization.NumberStyles.None, null, out IPPart) && (IPPart < 256)))
             {
 
               try
@@ -2250,9 +2260,7 @@ namespace IOEvent
 
       // The textbox must hold a non-negative whole number. Only 0 to 65535 µs is accepted, and 0
       // disables the filter.
-      FilterTime = Convert.ToUInt32(TB_FilterTime.Text);
-
-      if (FilterTime > 65535)
+      if (!UInt32.TryParse(TB_FilterTime.Text, out FilterTime) || (FilterTime > 65535))
       {
         MessageBox.Show("The filter time you enter is not valid, please try again.", "Filter time error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
         return;
@@ -2262,7 +2270,16 @@ namespace IOEvent
       // form and two header lines. AutoFlush writes each event line out as soon as it is logged.
       if (CB_SaveInFile.Checked == true)
       {
-        sw_File = new System.IO.StreamWriter(TB_SaveFileName.Text, false);
+        try
+        {
+          sw_File = new System.IO.StreamWriter(TB_SaveFileName.Text, false);
+        }
+        catch (Exception e_File)
+        {
+          // No file name chosen, or one that cannot be written: nothing has been started yet.
+          MessageBox.Show("Log file exception occur : " + e_File.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+          return;
+        }
         sw_File.AutoFlush = true;
         sw_File.WriteLine("Module event initialisation :");
         SaveInitialisationInTextFile();
@@ -2319,7 +2336,20 @@ namespace IOEvent
         SocketClient.ReceiveBufferSize = 1048576;  // SocketBufferSize
         // The event stream uses TCP port 8989, separate from the SOAP port 5555 used for
         // configuration. The socket is connected before events are enabled on the module.
-        SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text, 8989);
+        try
+        {
+          SocketClient.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text, 8989);
+        }
+        catch (Exception e_Connect)
+        {
+          MessageBox.Show("Socket connection exception occur : " + e_Connect.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+          // The unconnected socket is not kept: the stop path shuts down a stored one. It still
+          // closes the client and the log file.
+          SocketClient.Close();
+          SocketClient = null;
+          B_StopEvent_Click(null, null);
+          return;
+        }
 
         // Each event frame is a run of 32-bit words: source mask and input state, plus time stamp
         // high and low words in front when TimeStamp is 1. That gives (2+0)*4 = 8 bytes without a
@@ -2332,7 +2362,7 @@ namespace IOEvent
         // waiting when the first frame arrives.
         Client.Start(SocketClient);
 
-        Thread MyThread = new Thread(this.ClientThreadFct);
+        MyThread = new Thread(this.ClientThreadFct);
         MyThread.Priority = ThreadPriority.Lowest;
         MyThread.Start();
 
@@ -2386,6 +2416,9 @@ namespace IOEvent
       if (Client != null)
       {
         Client.Stoop();
+        // The reader thread ends once ReadData returns null. It is waited for, so that it never
+        // reads a cleared Client or writes to a closed log file.
+        if (MyThread != null) MyThread.Join();
         Client = null;
       }
 
@@ -2454,7 +2487,7 @@ namespace IOEvent
 
     /// <summary>
     /// Runs on its own thread and ends only when ReadData returns null. It writes only into the
-    /// Display* strings, and DisplayTimer copies those to the controls.
+    /// Display* fields (and the log file), and DisplayTimer copies those to the controls.
     /// </summary>
     private void ClientThreadFct()
     {
@@ -2504,6 +2537,8 @@ namespace IOEvent
           // input-state text. The variable names are swapped relative to that, so check both uses
           // before renaming.
           vConvertEventInfos(BitConverter.ToUInt32(FrameBuffer, FrameBufferPos), BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4), out EventDataStrFile, out EventDataStr);
+          DisplayEventMask = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos);
+          DisplayEventState = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4);
           // DisplayTimeStamp is cleared when the event logic starts, so without time stamps this
           // field stays empty in the log line.
           EventStringFile = EventStringFile + ';' + DisplayTimeStamp + ';' + EventDataStrFile + ';' + EventDataStr;
@@ -2528,11 +2563,18 @@ namespace IOEvent
     /// </summary>
     private void DisplayTimer_Tick(object sender, System.EventArgs e)
     {
+      string EventMaskStr, EventStateStr;
+
       TB_EventHistoric.Text = DisplayText;
       TB_EventHistoric.SelectionStart = TB_EventHistoric.Text.Length;
       TB_EventHistoric.ScrollToCaret();
       L_TimeStamp.Text = DisplayTimeStamp;
       L_EventCounter.Text = DisplayEventCounter;
+      // The indicators show the last event, once one came.
+      if (DisplayEventCounter != "")
+      {
+        vConvertEventInfos(DisplayEventMask, DisplayEventState, out EventMaskStr, out EventStateStr);
+      }
     }
 
     private void B_SelectFile_Click(object sender, System.EventArgs e)

@@ -33,8 +33,8 @@ Public Class AsyncClientStream
         ' Nothing is returned and Start returns False.
         If (NbrOfFrames <> 0) And (SingleFramesSize <> 0) Then
             ' The first call builds the ring and returns slot 0. Later calls hand out the next
-            ' free slot.
-            If (Not (Initialised)) Then
+            ' free slot, also after Stoop, so a block completing then does not start again.
+            If (IsNothing(bStreamDataBuffer)) Then
                 Initialised = True
                 WriteStreamIndex = 0
                 ReadStreamIndex = 0
@@ -219,8 +219,20 @@ Public Class AsyncClientStream
         ' The callback re-arms the receive only while started and while a buffer is available.
         If (asyn.IsCompleted) And (Initialised) Then
 
-            ' Read data from the client socket.
-            ReadByte = sClient.EndReceive(asyn)
+            Try
+                ' Read data from the client socket.
+                ReadByte = sClient.EndReceive(asyn)
+            Catch e As System.Exception
+                ' As in ClientThreadFct, a socket error ends the reception with a message, unless
+                ' Stoop has cleared Initialised before the owner's shutdown.
+                If (Initialised) Then
+                    Initialised = False
+                    receiveDone.Set()
+                    MessageBox.Show("Socket reception exception occur : " + e.Message, _
+                        "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End If
+                Exit Sub
+            End Try
 
             If (ReadByte <= 0) Then
                 MessageBox.Show("MSX-E module have close the socket connection." _
