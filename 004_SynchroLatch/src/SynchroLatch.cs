@@ -1531,9 +1531,9 @@ namespace SynchroLatch
 						DisplayTimeStamp = ConvertFromTime_T(ulTimeStampHigh, ulTimeStampLow);
 						Information_1 += DisplayTimeStamp;
 					}
-					//display latch information
-					vConvertSynchroLatchInfos((BitConverter.ToUInt32(Data,cpt+4)),out LatchedState);
 					DisplayLatchedState = BitConverter.ToUInt32(Data,cpt+4);
+					//display latch information
+					vConvertSynchroLatchInfos(DisplayLatchedState,out LatchedState);
 					// DisplayTimeStamp stays empty when the time stamp is not used, which leaves
 					// the date column empty in the file.
 					Information_2 += ';' +  DisplayTimeStamp + ';' + LatchedState;

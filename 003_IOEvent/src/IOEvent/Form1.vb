@@ -541,10 +541,10 @@ Public Class Form1
                 DisplayTimeStamp = ConvertFromTime_T(ulReadHigh, ulReadLow)
                 EventData += DisplayTimeStamp
             End If
-            'Convert event infos ulongs into string
-            vConvertEventInfos(BitConverter.ToUInt32(Buffer, ReadIndex + 0), BitConverter.ToUInt32(Buffer, ReadIndex + 4), ChannelEvent, ChannelState)
             DisplayEventMask = BitConverter.ToUInt32(Buffer, ReadIndex + 0)
             DisplayEventState = BitConverter.ToUInt32(Buffer, ReadIndex + 4)
+            'Convert event infos ulongs into string
+            vConvertEventInfos(DisplayEventMask, DisplayEventState, ChannelEvent, ChannelState)
             'Display Infos
             EventData += Environment.NewLine + _
                 "Event source: " + ChannelEvent + " / " + _

@@ -2533,12 +2533,12 @@ namespace IOEvent
           }
 
           string EventDataStr, EventDataStrFile;
+          DisplayEventMask = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos);
+          DisplayEventState = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4);
           // The first out argument receives the source-mask text and the second receives the
           // input-state text. The variable names are swapped relative to that, so check both uses
           // before renaming.
-          vConvertEventInfos(BitConverter.ToUInt32(FrameBuffer, FrameBufferPos), BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4), out EventDataStrFile, out EventDataStr);
-          DisplayEventMask = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos);
-          DisplayEventState = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4);
+          vConvertEventInfos(DisplayEventMask, DisplayEventState, out EventDataStrFile, out EventDataStr);
           // DisplayTimeStamp is cleared when the event logic starts, so without time stamps this
           // field stays empty in the log line.
           EventStringFile = EventStringFile + ';' + DisplayTimeStamp + ';' + EventDataStrFile + ';' + EventDataStr;
