@@ -28,7 +28,7 @@ Public Class AsyncClientStream
     Public SingleFramesSize As Integer = 0
 
     Private Function GetNextStreamBuffer(ByVal SocketClient As Socket) As Byte()
-        Dim CurrentSockeBufferSize As Integer = 0
+        Dim CurrentSocketBufferSize As Integer = 0
         ' NbrOfFrames and SingleFramesSize must be set to non-zero values before Start, otherwise
         ' Nothing is returned and Start returns False.
         If (NbrOfFrames <> 0) And (SingleFramesSize <> 0) Then
@@ -45,7 +45,7 @@ Public Class AsyncClientStream
 
                 Try
                     ' Save current Socket buffer size 
-                    CurrentSockeBufferSize = SocketClient.ReceiveBufferSize
+                    CurrentSocketBufferSize = SocketClient.ReceiveBufferSize
 
                     ' Raise the socket receive buffer to at least 2097152 bytes. A larger size is
                     ' kept as it is.
@@ -54,7 +54,7 @@ Public Class AsyncClientStream
                     End If
                 Catch
                     ' Put the old size: Don't modified it
-                    SocketClient.ReceiveBufferSize = CurrentSockeBufferSize
+                    SocketClient.ReceiveBufferSize = CurrentSocketBufferSize
                 End Try
 
                 ' 2097152 / 64000 = 32.768, times 10 = 327.68, which CInt rounds to 328 slots.
@@ -65,9 +65,7 @@ Public Class AsyncClientStream
                 ReDim bStreamDataBuffer(NbrOfStreams)
 
                 For i As Integer = 0 To NbrOfStreams - 1
-                    Dim bSpacerBuffer() As Byte = New Byte(DataStreamSize) {}
-
-                    bStreamDataBuffer(i) = bSpacerBuffer
+                    bStreamDataBuffer(i) = New Byte(DataStreamSize) {}
                 Next
 
                 Return (bStreamDataBuffer(0))
