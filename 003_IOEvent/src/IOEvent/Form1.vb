@@ -172,23 +172,23 @@ Public Class Form1
         'our return value
         Dim t As DateTime
         Dim ms As ULong
-        Dim nanos As ULong
+        Dim micros As ULong
         Dim reference As DateTime
-        Dim secsSince1970 As Long
+        Dim ticks As Long
 
         ' millisecs data of the timestamp
         ms = ulTimeStampLow \ 1000
-        ' nanoseconds data of the timestamp
-        nanos = ulTimeStampLow Mod 1000
+        ' microseconds data of the timestamp
+        micros = ulTimeStampLow Mod 1000
 
         reference = New DateTime(1970, 1, 1, 0, 0, 0, 0)
         ' One second is 10,000,000 DateTime ticks, added to the tick count of 1970-01-01. For
         ' example, ulTimeStampHigh = 60 gives 1970-01-01 00:01:00. The result has no time zone
         ' conversion.
-        secsSince1970 = reference.Ticks + (ulTimeStampHigh * 10000000)
-        t = New DateTime(secsSince1970)
+        ticks = reference.Ticks + (ulTimeStampHigh * 10000000)
+        t = New DateTime(ticks)
         'Build returned string date
-        Return t.ToString + "." + ms.ToString("D3") + "." + nanos.ToString("D3")
+        Return t.ToString + "." + ms.ToString("D3") + "." + micros.ToString("D3")
 
     End Function
 
