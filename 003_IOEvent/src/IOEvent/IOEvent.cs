@@ -1788,7 +1788,6 @@ namespace IOEvent
     {
       IniFile IniFile = new IniFile(FileName);
       string url;
-      string ReadValue;
       string WantTimeStamp;
       string SaveInFile;
       string SaveFilename;
@@ -2078,14 +2077,14 @@ namespace IOEvent
       ulong ulTimeStampMs = ulTimeStampLow / 1000;
       ulong ulTimeStampUs = ulTimeStampLow % 1000;
 
-      System.DateTime time = new System.DateTime(1970, 1, 1, 0, 0, 0, 0);
+      System.DateTime reference = new System.DateTime(1970, 1, 1, 0, 0, 0, 0);
       // The seconds are multiplied as ulong and only then cast to long. The cast happens after the
       // multiplication.
-      long lTicks = time.Ticks + (long)(ulTimeStampHigh * 10000000);
+      long lTicks = reference.Ticks + (long)(ulTimeStampHigh * 10000000);
 
-      System.DateTime time2 = new System.DateTime(lTicks);
+      System.DateTime eventTime = new System.DateTime(lTicks);
 
-      return time2.ToString() + "." + ulTimeStampMs.ToString("D3") + "." + ulTimeStampUs.ToString("D3");
+      return eventTime.ToString() + "." + ulTimeStampMs.ToString("D3") + "." + ulTimeStampUs.ToString("D3");
     }
 
     /// <summary>
@@ -2125,7 +2124,7 @@ namespace IOEvent
 
     private void B_Connection_Click(object sender, System.EventArgs e)
     {
-      byte[] temp = new Byte[200];
+      byte[] ModuleInfo = new Byte[200];
       ASCIIEncoding AE = new ASCIIEncoding();
       ulong IPPart;
 
@@ -2179,9 +2178,9 @@ namespace IOEvent
                 // query also serves as the connection test.
                 MSXECommon.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555";
                 MSXE1516.Url = MSXECommon.Url;
-                MSXECommon.GetModuleType(out temp);
+                MSXECommon.GetModuleType(out ModuleInfo);
                 // The module type comes back as bytes and is shown as ASCII text.
-                l_ModuleInfo.Text = AE.GetString(temp);
+                l_ModuleInfo.Text = AE.GetString(ModuleInfo);
 
                 // The configuration group is enabled only after the module has answered.
                 GB_EventConfiguration.Enabled = true;
@@ -2532,17 +2531,14 @@ namespace IOEvent
             FrameBufferPos = 0;
           }
 
-          string EventDataStr, EventDataStrFile;
+          string EventMaskStr, EventStateStr;
           DisplayEventMask = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos);
           DisplayEventState = BitConverter.ToUInt32(FrameBuffer, FrameBufferPos + 1 * 4);
-          // The first out argument receives the source-mask text and the second receives the
-          // input-state text. The variable names are swapped relative to that, so check both uses
-          // before renaming.
-          vConvertEventInfos(DisplayEventMask, DisplayEventState, out EventDataStrFile, out EventDataStr);
+          vConvertEventInfos(DisplayEventMask, DisplayEventState, out EventMaskStr, out EventStateStr);
           // DisplayTimeStamp is cleared when the event logic starts, so without time stamps this
           // field stays empty in the log line.
-          EventStringFile = EventStringFile + ';' + DisplayTimeStamp + ';' + EventDataStrFile + ';' + EventDataStr;
-          EventString = EventString + Environment.NewLine + "Event source: " + EventDataStrFile + " / Input state: " + EventDataStr;
+          EventStringFile = EventStringFile + ';' + DisplayTimeStamp + ';' + EventMaskStr + ';' + EventStateStr;
+          EventString = EventString + Environment.NewLine + "Event source: " + EventMaskStr + " / Input state: " + EventStateStr;
 
 
           // DisplayText only grows while the logic runs. It is reset on start and on connection,
