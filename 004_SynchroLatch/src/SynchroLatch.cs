@@ -1120,16 +1120,16 @@ namespace SynchroLatch
 		{
 			// ulTimeStampLow is split into two three-digit groups. For example 123456 gives "123"
 			// and "456", shown as ".123.456" after the seconds.
-			ulong ulTickTime = ulTimeStampLow/1000L;
-			ulong ulTickTime2 =	ulTimeStampLow%1000L;
+			ulong ulTimeStampMs = ulTimeStampLow/1000L;
+			ulong ulTimeStampUs =	ulTimeStampLow%1000L;
 
-			DateTime sTime = new DateTime(1970, 1, 1, 0, 0, 0, 0);
+			DateTime sReference = new DateTime(1970, 1, 1, 0, 0, 0, 0);
 			// ulTimeStampHigh counts seconds since 1970-01-01. The DateTime is built without a
 			// time zone, so ToString prints it unconverted.
-			long lTicks = sTime.Ticks + (long)ulTimeStampHigh * TimeSpan.TicksPerSecond;
+			long lTicks = sReference.Ticks + (long)ulTimeStampHigh * TimeSpan.TicksPerSecond;
 
-			DateTime sNow = new DateTime(lTicks);
-			return sNow.ToString() + '.' + ulTickTime.ToString("D3") + '.' + ulTickTime2.ToString("D3"); 
+			DateTime sEventTime = new DateTime(lTicks);
+			return sEventTime.ToString() + '.' + ulTimeStampMs.ToString("D3") + '.' + ulTimeStampUs.ToString("D3"); 
 		}
 		
 		//*********************************************
@@ -1500,7 +1500,7 @@ namespace SynchroLatch
 		{
 			//local variable
 			byte[] Data;
-			int  cpt = 0;
+			int  DataOffset = 0;
 			ulong SynchroLatchEventCounter = 0;
 			ulong ulTimeStampHigh = 0;
 			ulong ulTimeStampLow = 0;
@@ -1514,10 +1514,10 @@ namespace SynchroLatch
 					string LatchedState;
 					// The counter is taken before the increment, so the first event is numbered 0
 					// while the displayed count becomes 1.
-					string Information_1 = "Latched state event " + SynchroLatchEventCounter.ToString() + ": ";
+					string ScreenInformation = "Latched state event " + SynchroLatchEventCounter.ToString() + ": ";
 					// The "000" format pads the file line to three digits (event 7 becomes "007")
 					// so the columns line up under the file header.
-					string Information_2="Latched state event " + SynchroLatchEventCounter.ToString("000") + ": ";
+					string FileInformation="Latched state event " + SynchroLatchEventCounter.ToString("000") + ": ";
 					SynchroLatchEventCounter++;
 					DisplaySynchroLatchCounter = SynchroLatchEventCounter.ToString();
 					//if time stamp used :
@@ -1527,23 +1527,23 @@ namespace SynchroLatch
 						ulTimeStampLow  = BitConverter.ToUInt32(Data,4);
 						// Skip the two time stamp words (2 * 4 bytes) so the flag word and latched
 						// state are read after them.
-						cpt = 8;	
+						DataOffset = 8;	
 						DisplayTimeStamp = ConvertFromTime_T(ulTimeStampHigh, ulTimeStampLow);
-						Information_1 += DisplayTimeStamp;
+						ScreenInformation += DisplayTimeStamp;
 					}
-					DisplayLatchedState = BitConverter.ToUInt32(Data,cpt+4);
+					DisplayLatchedState = BitConverter.ToUInt32(Data,DataOffset+4);
 					//display latch information
 					vConvertSynchroLatchInfos(DisplayLatchedState,out LatchedState);
 					// DisplayTimeStamp stays empty when the time stamp is not used, which leaves
 					// the date column empty in the file.
-					Information_2 += ';' +  DisplayTimeStamp + ';' + LatchedState;
-					Information_1 = Information_1 + Environment.NewLine + "Latched state: " + LatchedState;
+					FileInformation += ';' +  DisplayTimeStamp + ';' + LatchedState;
+					ScreenInformation = ScreenInformation + Environment.NewLine + "Latched state: " + LatchedState;
 					//write event in buffer
-					DisplayText = DisplayText + Information_1 + Environment.NewLine;
+					DisplayText = DisplayText + ScreenInformation + Environment.NewLine;
 					//write event in file
 					if (CB_SaveInFile.Checked)
 					{
-						sw_File.WriteLine(Information_2);
+						sw_File.WriteLine(FileInformation);
 					}
 				}
 			}
