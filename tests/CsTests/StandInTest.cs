@@ -113,6 +113,11 @@ namespace CsTests
       for (int i = 0; i < 4; i++) Find<TextBox>(form, "TB_IPAddress_" + i).Text = parts[i];
     }
 
+    protected static string Address(Form form)
+    {
+      return string.Join(".", new[] { 0, 1, 2, 3 }.Select(i => Find<TextBox>(form, "TB_IPAddress_" + i).Text));
+    }
+
     protected static void Click(Form form, string name)
     {
       Find<Button>(form, name).PerformClick();
